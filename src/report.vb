@@ -1,0 +1,384 @@
+Imports System.Data.OleDb
+Public Class report
+    Dim cmd As OleDbCommand
+    Dim con As OleDbConnection
+    Dim dr As OleDbDataReader
+    Dim dr1 As OleDbDataReader
+    Dim a As Integer
+    Dim pre As Double
+    Dim totaldebit, totalcredit As Double
+    Dim p As String
+    Dim rn As Long
+    ''' <summary>
+    ''' Builds one party's ledger as HTML text and shows it in WebBrowser1. id selects the opening
+    ''' balance, and qry is run as given. qry's columns are read by position: 0 date, 1 narration, 2
+    ''' debit amount, 3 credit amount. dfrom and dto only feed the heading and the opening balance,
+    ''' so qry must apply the range itself.
+    ''' </summary>
+    Public Sub fillreport(ByVal id As Integer, ByVal qry As String, ByVal dfrom As Date, ByVal dto As Date, ByVal party As String)
+        ' This local hides the field of the same name. It starts at 1 and only grows, so every
+        ' ledger row adds to pre rather than restarting the balance.
+        Dim a As Integer
+        Try
+            a = 1
+            ' The database is ladger.accdb in the program folder, opened through the ACE 12.0 OLE
+            ' DB provider.
+            Dim str As String = "Provider=Microsoft.ACE.OLEDB.12.0;data source=" & Application.StartupPath & "/ladger.accdb;"
+            con = New OleDbConnection(str)
+            con.Open()
+            Me.Show()
+            p = party
+
+            ' Text is appended, never cleared, so a second call on the same form adds a second
+            ' document to the buffer.
+            Me.RichTextBox1.Text += "<html>" & vbNewLine
+            Me.RichTextBox1.Text += "<center><head>" & vbNewLine
+            Me.RichTextBox1.Text += "<TITLE> REPORT </title>" & vbNewLine
+            Me.RichTextBox1.Text += "<style type=""text/css"" > " & vbNewLine
+            ' style.css is resolved relative to the folder of the saved .htm file.
+            Me.RichTextBox1.Text += "@import url(""style.css"");" & vbNewLine
+            Me.RichTextBox1.Text += "</style>"
+            Me.RichTextBox1.Text += "</head></center>" & vbNewLine
+            Me.RichTextBox1.Text += "<body>" & vbNewLine
+            Me.RichTextBox1.Text += "<table  border=1 id=""box-table-b"">" & vbNewLine
+            Me.RichTextBox1.Text += "<tr>" & vbNewLine
+            Me.RichTextBox1.Text += "<td>" & vbNewLine
+            Me.RichTextBox1.Text += "Ledger<br>" & vbNewLine
+            Me.RichTextBox1.Text += "</td>" & vbNewLine
+            Me.RichTextBox1.Text += "</tr>" & vbNewLine
+            Me.RichTextBox1.Text += "</table>" & vbNewLine
+
+            Me.RichTextBox1.Text += "<table  border=1 id=""box-table-b"">" & vbNewLine
+            Me.RichTextBox1.Text += "<tr>" & vbNewLine
+            Me.RichTextBox1.Text += "<td>" & vbNewLine
+
+            Me.RichTextBox1.Text += "<b>" & Today.Date.ToString("dd/MMM/yyyy") & "</b><br>" & vbNewLine
+            Me.RichTextBox1.Text += "</td>" & vbNewLine
+            Me.RichTextBox1.Text += "</tr>" & vbNewLine
+            Me.RichTextBox1.Text += "</table>" & vbNewLine
+
+
+            Me.RichTextBox1.Text += "<b>" & vbNewLine
+            Me.RichTextBox1.Text += "<table  border=1 id=""box-table-b"">" & vbNewLine
+            Me.RichTextBox1.Text += "<tr>" & vbNewLine
+            Me.RichTextBox1.Text += "<th>Party: " & party & "</th>" & vbNewLine
+            Me.RichTextBox1.Text += "</tr>" & vbNewLine
+            Me.RichTextBox1.Text += "</table>" & vbNewLine
+            Me.RichTextBox1.Text += "<table border=1 id=""box-table-b"">" & vbNewLine
+            Me.RichTextBox1.Text += "<tr>" & vbNewLine
+            Me.RichTextBox1.Text += "<th>Date " & Format(dfrom, "dd/MMM/yyyy") & " - " & Format(dto, "dd/MMM/yyyy") & "</th>" & vbNewLine
+            Me.RichTextBox1.Text += "</tr>" & vbNewLine
+            Me.RichTextBox1.Text += "</table>" & vbNewLine
+            Me.RichTextBox1.Text += "</b>" & vbNewLine
+            Me.RichTextBox1.Text += "<hr>" & vbNewLine
+
+            Me.RichTextBox1.Text += "<table border=1 id=""box-table-b"">" & vbNewLine
+            Me.RichTextBox1.Text += "<tr>" & vbNewLine
+
+            Me.RichTextBox1.Text += "<th>Date</th>" & vbNewLine
+            Me.RichTextBox1.Text += "<th>Narration</th>" & vbNewLine
+            Me.RichTextBox1.Text += "<th>Credit</th>" & vbNewLine
+            Me.RichTextBox1.Text += "<th>Debit</th>" & vbNewLine
+            Me.RichTextBox1.Text += "<th>Balance</th>" & vbNewLine
+            Me.RichTextBox1.Text += "</tr>" & vbNewLine
+
+            ' The opening balance is credits minus debits strictly before dfrom, so entries dated
+            ' dfrom appear as rows instead. For example, 500 credit and 800 debit gives -300,
+            ' shown under Debit.
+            Dim v As String = "select sum(camount)-sum(damount) from ladger where accountid=" & id & " and billdate<#" & Format(dfrom, "dd/MMM/yyyy") & "#"
+            cmd = New OleDbCommand(v, con)
+            Dim v1 As Object = cmd.ExecuteScalar
+            ' Access returns Null for SUM over no rows, so ExecuteScalar gives DBNull, whose
+            ' ToString is "". In that case no opening row is written and pre keeps whatever value
+            ' it held.
+            If v1.ToString = "" Then
+                totalcredit = 0
+            Else
+                Me.RichTextBox1.Text += "<tr>" & vbNewLine
+                If Val(v1.ToString) < 0 Then
+                    totaldebit = Val(v1.ToString)
+                    Me.RichTextBox1.Text += "<td>" & Format(dfrom, "dd/MMM/yyyy") & "</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td>Previous credit balance</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td></td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
+                    pre = totaldebit
+                Else
+                    totalcredit = Val(v1.ToString)
+                    Me.RichTextBox1.Text += "<td>" & Format(dfrom, "dd/MMM/yyyy") & "</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td>Previous credit balance</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td align=right>" & totalcredit & "</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td></td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td align=right>" & totalcredit & "</td>" & vbNewLine
+                    pre = totalcredit
+
+                End If
+                Me.RichTextBox1.Text += "</tr>" & vbNewLine
+                a = a + 1
+            End If
+
+            cmd = New OleDbCommand(qry, con)
+            dr = cmd.ExecuteReader
+            Do While dr.Read
+                Me.RichTextBox1.Text += "<tr>" & vbNewLine
+                Me.RichTextBox1.Text += "<td>" & Format(dr(0), "dd/MMM/yyyy") & "</td>" & vbNewLine
+                Me.RichTextBox1.Text += "<td>" & dr(1).ToString & "</td>" & vbNewLine
+                Dim v2 As Double
+                ' Val reads the leading number and returns 0 for an empty or Null amount.
+                v2 = Val(dr(3).ToString)
+                ' Despite their names, these hold only the current row's amounts, not totals.
+                totalcredit = v2
+                Me.RichTextBox1.Text += "<td align=right>" & v2.ToString("#0.00") & "</td>" & vbNewLine
+                v2 = 0
+                v2 = Val(dr(2).ToString)
+                totaldebit = v2
+                Me.RichTextBox1.Text += "<td align=right>" & v2.ToString("#0.00") & "</td>" & vbNewLine
+                v2 = 0
+                If a = 0 Then
+                    Me.RichTextBox1.Text += "<td align=right>" & (Val(totalcredit - totaldebit).ToString("#0.00")) & "</td>" & vbNewLine
+                    pre = Val(totalcredit - totaldebit)
+                Else
+                    ' Running balance: with pre 200, credit 50 and debit 120, the row shows 130,
+                    ' and 130 carries to the next row.
+                    Me.RichTextBox1.Text += "<td align=right>" & (Val(pre + totalcredit - totaldebit).ToString("#0.00")) & "</td>" & vbNewLine
+                    pre = pre + totalcredit - totaldebit
+                End If
+                Me.RichTextBox1.Text += "</tr>" & vbNewLine
+            Loop
+            Me.RichTextBox1.Text += "</table>" & vbNewLine
+            Me.RichTextBox1.Text += "<br>" & vbNewLine
+            Me.RichTextBox1.Text += "<b>Closing Balance:</b> " & pre.ToString("#0.00") & vbNewLine
+            Me.RichTextBox1.Text += "</body>" & vbNewLine
+            Me.RichTextBox1.Text += "</html>"
+            ' The file is named after the party. FormClosing deletes the same name.
+            Me.RichTextBox1.SaveFile(p & ".htm", RichTextBoxStreamType.PlainText)
+            WebBrowser1.Navigate(Application.StartupPath & "\" & p & ".htm")
+            ' The RichTextBox only serves as a text buffer for the HTML and stays hidden once the
+            ' page is loaded.
+            Me.RichTextBox1.Visible = False
+        Catch ex As Exception
+            ' Any failure shows the message only. The page built so far is not saved or shown.
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        ' The print, setup and save buttons act on the page loaded in WebBrowser1, so they only
+        ' work after a report has been navigated to.
+        WebBrowser1.ShowPrintPreviewDialog()
+    End Sub
+
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        WebBrowser1.ShowPageSetupDialog()
+
+    End Sub
+
+    ''' <summary>
+    ''' Both report files are removed because either report may have been built. If the first delete
+    ''' throws, the second is skipped and the error is ignored.
+    ''' </summary>
+    Private Sub report_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        Try
+            My.Computer.FileSystem.DeleteFile(p & ".htm")
+            My.Computer.FileSystem.DeleteFile("closing.htm")
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Builds a closing-balance page for parties s(0) to s(c-1), so s and bsel need at least c
+    ''' items. If bsel(w) is False, the party gets one row with its balance over all dates. If True,
+    ''' it gets a full ledger starting from its consolidate date.
+    ''' </summary>
+    Public Sub reportclosing(ByVal s As String(), ByVal c As Integer, ByVal bsel() As Boolean)
+        Try
+            Dim str As String = "Provider=Microsoft.ACE.OLEDB.12.0;data source=" & Application.StartupPath & "/ladger.accdb;"
+            con = New OleDbConnection(str)
+            con.Open()
+            Me.Show()
+            Dim dcredit As DateTime
+            Me.RichTextBox1.Text += "<html>" & vbNewLine
+            Me.RichTextBox1.Text += "<center><head>" & vbNewLine
+            Me.RichTextBox1.Text += "<TITLE> REPORT </title>" & vbNewLine
+            Me.RichTextBox1.Text += "<style type=""text/css"" > " & vbNewLine
+            Me.RichTextBox1.Text += "@import url(""style.css"");" & vbNewLine
+            Me.RichTextBox1.Text += "</style>"
+            Me.RichTextBox1.Text += "</head></center>" & vbNewLine
+            Me.RichTextBox1.Text += "<body>" & vbNewLine
+            Me.RichTextBox1.Text += "<h3>Closing Balance</h3><br>" & vbNewLine
+            Me.RichTextBox1.Text += "<b>" & vbNewLine
+
+            For w As Integer = 0 To c - 1
+                Dim totalcreditr, totaldebitr As Double
+                If bsel(w) = False Then
+                    Me.RichTextBox1.Text += "<table border=1 id=""box-table-b"">" & vbNewLine
+                    Me.RichTextBox1.Text += "<tr>" & vbNewLine
+
+                    Me.RichTextBox1.Text += "<th>Party</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "<th>Credit</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "<th>Debit</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "</tr>" & vbNewLine
+
+                    Me.RichTextBox1.Text += "</b>" & vbNewLine
+                    Me.RichTextBox1.Text += "<tr>" & vbNewLine
+
+                    Me.RichTextBox1.Text += "<td>" & s(w) & "</td>" & vbNewLine
+                    ' OLE DB binds ? placeholders by position, not by name, so the order of
+                    ' Parameters.Add calls must match the order of the ?s.
+                    str = " select sum(camount)-sum(damount) as bal from ladger where accountid=(select customer_id from customer_master where customer_name=?)"
+                    cmd = New OleDbCommand(str, con)
+                    cmd.Parameters.AddWithValue("@name", s(w))
+                    dr = cmd.ExecuteReader
+                    ' An aggregate query always returns one row. A party with no entries reads ""
+                    ' here, Val gives 0, and it falls to the credit branch with an empty cell.
+                    If dr.Read Then
+                        ' A negative balance is shown as a positive Debit figure, for example -300
+                        ' prints 300 under Debit.
+                        If Val(dr(0).ToString) < 0 Then
+                            Me.RichTextBox1.Text += "<td></td>" & vbNewLine
+                            totaldebitr += -1 * Val(dr(0).ToString)
+                            Me.RichTextBox1.Text += "<td>" & -1 * Val(dr(0).ToString) & "</td>" & vbNewLine
+                        Else
+                            totalcreditr += Val(dr(0).ToString)
+                            Me.RichTextBox1.Text += "<td>" & dr(0).ToString & "</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td></td>" & vbNewLine
+
+                        End If
+
+                    Else
+                        Me.RichTextBox1.Text += "<td></td>" & vbNewLine
+                        Me.RichTextBox1.Text += "<td></td>" & vbNewLine
+
+                    End If
+
+                    Me.RichTextBox1.Text += "</tr>" & vbNewLine
+
+                    Me.RichTextBox1.Text += "</table>" & vbNewLine
+                Else
+                    Me.RichTextBox1.Text += "<table  border=1 id=""box-table-b"">" & vbNewLine
+                    Me.RichTextBox1.Text += "<tr>" & vbNewLine
+                    Me.RichTextBox1.Text += "<th>Party: " & s(w) & "</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "</tr>" & vbNewLine
+                    Me.RichTextBox1.Text += "</table>" & vbNewLine
+                    Me.RichTextBox1.Text += "<table border=1 id=""box-table-b"">" & vbNewLine
+                    Me.RichTextBox1.Text += "<tr>" & vbNewLine
+
+                    Me.RichTextBox1.Text += "<th>Date</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "<th>Narration</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "<th>Credit</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "<th>Debit</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "<th>Balance</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "</tr>" & vbNewLine
+                    ' dcredit is declared before the For loop. A party with no consolidate row
+                    ' keeps the previous party's date, or 01/01/0001 for the first party.
+                    Dim v As String = "select cdate from consolidate where accountid=(select customer_id from customer_master where customer_name=?)"
+                    cmd = New OleDbCommand(v, con)
+                    cmd.Parameters.AddWithValue("@name", s(w))
+                    dr = cmd.ExecuteReader
+                    If dr.Read Then
+                        dcredit = CDate(dr(0))
+                    End If
+                    Dim v1 As Object
+                    ' A DateTime never formats to an empty string, so this opening-balance query
+                    ' always runs.
+                    If dcredit.ToString <> "" Then
+                        v = "select sum(camount)-sum(damount) from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate<#" & Format(dcredit, "dd/MMM/yyyy") & "#"
+                        cmd = New OleDbCommand(v, con)
+                        cmd.Parameters.AddWithValue("@name", s(w))
+                        v1 = cmd.ExecuteScalar
+                    End If
+                    If v1.ToString = "" Then
+                        totalcredit = 0
+                    Else
+                        Me.RichTextBox1.Text += "<tr>" & vbNewLine
+                        If Val(v1.ToString) < 0 Then
+                            totaldebit = Val(v1.ToString)
+                            Me.RichTextBox1.Text += "<td>" & Format(dcredit, "dd/MMM/yyyy") & "</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td>Previous credit balance</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td></td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
+                            pre = totaldebit
+                        Else
+                            totalcredit = Val(v1.ToString)
+                            Me.RichTextBox1.Text += "<td>" & Format(dcredit, "dd/MMM/yyyy") & "</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td>Previous credit balance</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td align=right>" & totalcredit & "</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td></td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td align=right>" & totalcredit & "</td>" & vbNewLine
+                            pre = totalcredit
+
+                        End If
+                        Me.RichTextBox1.Text += "</tr>" & vbNewLine
+                    End If
+
+                    ' With an opening row, entries are listed from dcredit on (>=), so the entries
+                    ' before that date are counted once, in the opening figure. Otherwise all
+                    ' entries are listed.
+                    If v1.ToString <> "" Then
+                        str = "select billdate,narration,damount,camount from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate>=#" & Format(dcredit, "dd/MMM/yyyy") & "#"
+                    Else
+                        str = "select billdate,narration,damount,camount from ladger where accountid=(select customer_id from customer_master where customer_name=?)"
+                    End If
+                    cmd = New OleDbCommand(str, con)
+                    cmd.Parameters.AddWithValue("@name", s(w))
+                    dr = cmd.ExecuteReader
+                    ' A Dim with no initializer inside a loop body keeps its value between
+                    ' iterations in VB. So r is 0 only on the first ledger row of the whole run,
+                    ' not on the first row of each party.
+                    Dim r As Integer
+                    Do While dr.Read
+                        Me.RichTextBox1.Text += "<tr>" & vbNewLine
+                        Me.RichTextBox1.Text += "<td>" & Format(dr(0), "dd/MMM/yyyy") & "</td>" & vbNewLine
+                        Me.RichTextBox1.Text += "<td>" & dr(1).ToString & "</td>" & vbNewLine
+                        Dim v11 As Double
+                        v11 = Val(dr(3).ToString)
+                        totalcredit = v11
+                        Me.RichTextBox1.Text += "<td align=right>" & v11.ToString("#0.00") & "</td>" & vbNewLine
+                        v11 = 0
+                        v11 = Val(dr(2).ToString)
+                        totaldebit = v11
+                        Me.RichTextBox1.Text += "<td align=right>" & v11.ToString("#0.00") & "</td>" & vbNewLine
+                        v11 = 0
+                        ' On that first row pre is replaced by the row's own credit minus debit,
+                        ' not added to.
+                        If r = 0 Then
+                            Me.RichTextBox1.Text += "<td align=right>" & (Val(totalcredit - totaldebit).ToString("#0.00")) & "</td>" & vbNewLine
+                            pre = Val(totalcredit - totaldebit)
+                        Else
+
+                            Me.RichTextBox1.Text += "<td align=right>" & (Val(pre + totalcredit - totaldebit).ToString("#0.00")) & "</td>" & vbNewLine
+                            pre = pre + totalcredit - totaldebit
+                        End If
+                        r = r + 1
+                        Me.RichTextBox1.Text += "</tr>" & vbNewLine
+                    Loop
+                    Me.RichTextBox1.Text += "</table>" & vbNewLine
+
+                    Me.RichTextBox1.Text += "<br>" & vbNewLine
+                    Me.RichTextBox1.Text += "<b>Closing Balance:</b> " & pre.ToString("#0.00") & vbNewLine
+                End If
+                ' Reset so that one party's balance does not seed the next party's opening figure.
+                pre = 0
+                totalcredit = 0
+                totaldebit = 0
+            Next
+            Me.RichTextBox1.Text += "</body>" & vbNewLine
+            Me.RichTextBox1.Text += "</html>"
+            Me.RichTextBox1.SaveFile("closing.htm", RichTextBoxStreamType.PlainText)
+            WebBrowser1.Navigate(Application.StartupPath & "\closing.htm")
+            Me.RichTextBox1.Visible = False
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub report_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+        WebBrowser1.ShowSaveAsDialog()
+
+    End Sub
+End Class
