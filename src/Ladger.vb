@@ -20,7 +20,6 @@ Public Class Ladger
                 MsgBox("No amount specified", MsgBoxStyle.Information)
                 Exit Sub
             End If
-            rdb.Checked = True
             dgridladger.Rows.Add()
             ' AllowUserToAddRows is False, so the row just added is always the last one, at Count
             ' - 1.
@@ -227,7 +226,7 @@ Public Class Ladger
                     dgridfilldetail.Item(0, index).Value = Format([cdate], "dd/MMM/yyyy")
                     dgridfilldetail.Item(1, index).Value = "Previous credit balance"
                     dgridfilldetail.Item(3, index).Value = openingbalance
-                    dgridfilldetail.Item(4, index).Value = Val(dgridfilldetail.Item(2, index).Value)
+                    dgridfilldetail.Item(4, index).Value = Val(dgridfilldetail.Item(2, index).Value) - Val(dgridfilldetail.Item(3, index).Value)
                     index = index + 1
                 End If
             End If

@@ -50,6 +50,15 @@ Public Module App
         Return result
     End Function
 
+    ''' <summary>The rows of a grid, each as its cells joined by |.</summary>
+    Public Function gridrows(ByVal grid As DataGridView) As List(Of String)
+        Dim result As New List(Of String)
+        For Each row As DataGridViewRow In grid.Rows
+            result.Add(String.Join("|", row.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value & "")))
+        Next
+        Return result
+    End Function
+
     ''' <summary>Empties the tables and adds the parties, with customer_id 1, 2, ... in the order given.</summary>
     Public Sub parties(ByVal ParamArray names() As String)
         sql("delete from ladger")
