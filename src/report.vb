@@ -174,12 +174,12 @@ Public Class report
     End Sub
 
     ''' <summary>
-    ''' Both report files are removed because either report may have been built. If the first delete
-    ''' throws, the second is skipped and the error is ignored.
+    ''' Both report files are removed because either report may have been built. The party page is
+    ''' missing after a closing report; File.Delete passes over it, so closing.htm is still removed.
     ''' </summary>
     Private Sub report_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
-            My.Computer.FileSystem.DeleteFile(p & ".htm")
+            IO.File.Delete(p & ".htm")
             My.Computer.FileSystem.DeleteFile("closing.htm")
         Catch ex As Exception
         End Try
@@ -323,10 +323,9 @@ Public Class report
                     cmd = New OleDbCommand(str, con)
                     cmd.Parameters.AddWithValue("@name", s(w))
                     dr = cmd.ExecuteReader
-                    ' A Dim with no initializer inside a loop body keeps its value between
-                    ' iterations in VB. So r is 0 only on the first ledger row of the whole run,
-                    ' not on the first row of each party.
-                    Dim r As Integer
+                    ' r starts at 1 for each party, as a does in fillreport, so every row adds to
+                    ' pre, which holds the party's opening balance, or 0 without an opening row.
+                    Dim r As Integer = 1
                     Do While dr.Read
                         Me.RichTextBox1.Text += "<tr>" & vbNewLine
                         Me.RichTextBox1.Text += "<td>" & Format(dr(0), "dd/MMM/yyyy") & "</td>" & vbNewLine
@@ -340,8 +339,6 @@ Public Class report
                         totaldebit = v11
                         Me.RichTextBox1.Text += "<td align=right>" & v11.ToString("#0.00") & "</td>" & vbNewLine
                         v11 = 0
-                        ' On that first row pre is replaced by the row's own credit minus debit,
-                        ' not added to.
                         If r = 0 Then
                             Me.RichTextBox1.Text += "<td align=right>" & (Val(totalcredit - totaldebit).ToString("#0.00")) & "</td>" & vbNewLine
                             pre = Val(totalcredit - totaldebit)

@@ -74,11 +74,15 @@ Public Module App
         sql("insert into ladger(accountid,narration,damount,camount,billdate,todaydate) values(?,?,?,?,?,?)", accountid, narration, damount, camount, billdate, billdate)
     End Sub
 
-    ''' <summary>Shows the main window, clicks one of its buttons and returns the form that opened.</summary>
-    Public Function open(Of T As Form)(ByVal button As Func(Of Main_Window, Button)) As T
+    ''' <summary>
+    ''' Shows the main window, clicks one of its buttons and returns the form that opened. The messages
+    ''' shown meanwhile are answered and go to said; without said, there must be none.
+    ''' </summary>
+    Public Function open(Of T As Form)(ByVal button As Func(Of Main_Window, Button), Optional ByVal said As List(Of String) = Nothing) As T
         Dim main As New Main_Window
         main.Show()
-        button(main).PerformClick()
+        Dim shown As List(Of String) = answer(DialogResult.OK, Sub() button(main).PerformClick())
+        If said Is Nothing Then Assert.Empty(shown) Else said.AddRange(shown)
         Application.DoEvents()
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function

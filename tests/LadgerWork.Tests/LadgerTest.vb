@@ -98,8 +98,9 @@ Public Class LadgerTest
         For i As Integer = 1 To 101
             entry(1, "2026-05-10", "b" & i, 1, 0)
         Next
-        Dim frm As Ladger = Nothing
-        Assert.Equal(New String() {"You demo limit for Ladger is over"}, answer(DialogResult.OK, Sub() frm = open(Of Ladger)(Function(m) m.btnladger)))
+        Dim said As New List(Of String)
+        Dim frm As Ladger = open(Of Ladger)(Function(m) m.btnladger, said)
+        Assert.Equal(New String() {"You demo limit for Ladger is over"}, said)
         Assert.False(frm.btnadd.Enabled)
     End Sub
 End Class
