@@ -75,6 +75,22 @@ Public Module App
     End Sub
 
     ''' <summary>
+    ''' Acme (1): no consolidate row, 100 debit and 40 credit in May. Zeta (2): consolidate date
+    ''' 01/Jun/2026, 300 credit before it, then entries in June and July.
+    ''' </summary>
+    Public Sub twoparties()
+        parties("Acme", "Zeta")
+        entry(1, "2026-05-10", "b1", 100, 0)
+        entry(1, "2026-05-20", "r1", 0, 40)
+        entry(2, "2026-05-10", "r2", 0, 500)
+        entry(2, "2026-05-20", "b2", 200, 0)
+        entry(2, "2026-06-05", "b3", 100, 0)
+        entry(2, "2026-06-10", "r3", 0, 50)
+        entry(2, "2026-07-01", "b4", 30, 0)
+        sql("insert into consolidate(accountid,cdate) values(?,?)", 2, "2026-06-01")
+    End Sub
+
+    ''' <summary>
     ''' Shows the main window, clicks one of its buttons and returns the form that opened. The messages
     ''' shown meanwhile are answered and go to said; without said, there must be none.
     ''' </summary>

@@ -35,6 +35,15 @@ Public Class LadgerTest
         Assert.Equal("Close", frm.btnclose.Text)
     End Sub
 
+    ''' <summary>Text typed into a cell's editing box; its KeyUp is what the form listens to.</summary>
+    Private Shared Sub typeincell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer, ByVal text As String)
+        grid.CurrentCell = grid.Item(column, row)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        key(grid.EditingControl, Keys.D0, up:=True)
+        grid.EndEdit()
+    End Sub
+
     <Fact>
     Public Sub EditingAnAmountCellUpdatesTheTotals()
         parties("Acme")
@@ -42,16 +51,9 @@ Public Class LadgerTest
         frm.btnadd.PerformClick()
         enter(frm, "Acme", False, "1", False, "100")
         enter(frm, "Acme", False, "2", True, "30")
-        frm.dgridladger.CurrentCell = frm.dgridladger.Item(3, 0)
-        frm.dgridladger.BeginEdit(True)
-        frm.dgridladger.EditingControl.Text = "250"
-        key(frm.dgridladger.EditingControl, Keys.D0, up:=True)
+        typeincell(frm.dgridladger, 3, 0, "250")
         Assert.Equal("250", frm.lbltotaldebit.Text)
-        frm.dgridladger.EndEdit()
-        frm.dgridladger.CurrentCell = frm.dgridladger.Item(4, 1)
-        frm.dgridladger.BeginEdit(True)
-        frm.dgridladger.EditingControl.Text = "45"
-        key(frm.dgridladger.EditingControl, Keys.D5, up:=True)
+        typeincell(frm.dgridladger, 4, 1, "45")
         Assert.Equal("45", frm.lblcredittotal.Text)
     End Sub
 
@@ -75,21 +77,16 @@ Public Class LadgerTest
 
     <Fact>
     Public Sub PartyViewShowsRunningBalanceAndTotals()
-        parties("Acme", "Zeta")
-        entry(1, "2026-05-10", "b1", 100, 0)
-        entry(1, "2026-05-20", "r1", 0, 40)
-        entry(2, "2026-05-10", "r2", 0, 500)
-        entry(2, "2026-05-20", "b2", 200, 0)
-        entry(2, "2026-06-05", "b3", 100, 0)
-        sql("insert into consolidate(accountid,cdate) values(?,?)", 2, "2026-06-01")
+        twoparties()
         Dim frm As Ladger = open(Of Ladger)(Function(m) m.btnladger)
         frm.cmbparty.SelectedItem = "Acme"
         Assert.Equal(New String() {"10/May/2026|b1|100.00|0.00|100", "20/May/2026|r1|0.00|40.00|60"}, gridrows(frm.dgridfilldetail))
         Assert.Equal({"100", "40", "-60"}, {frm.lbltotaldebitdetail.Text, frm.lbltotalcreditdetail.Text, frm.lbltotalclosing.Text})
         ' With a consolidate row, the entries up to its date fold into one opening row.
         frm.cmbparty.SelectedItem = "Zeta"
-        Assert.Equal(New String() {"01/Jun/2026|Previous credit balance||300|-300", "05/Jun/2026|b3|100.00|0.00|-200"}, gridrows(frm.dgridfilldetail))
-        Assert.Equal({"100", "300", "200"}, {frm.lbltotaldebitdetail.Text, frm.lbltotalcreditdetail.Text, frm.lbltotalclosing.Text})
+        Assert.Equal(New String() {"01/Jun/2026|Previous credit balance||300|-300", "05/Jun/2026|b3|100.00|0.00|-200",
+                                   "10/Jun/2026|r3|0.00|50.00|-250", "01/Jul/2026|b4|30.00|0.00|-220"}, gridrows(frm.dgridfilldetail))
+        Assert.Equal({"130", "350", "220"}, {frm.lbltotaldebitdetail.Text, frm.lbltotalcreditdetail.Text, frm.lbltotalclosing.Text})
     End Sub
 
     <Fact>

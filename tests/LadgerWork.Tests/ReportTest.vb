@@ -5,17 +5,8 @@ Imports System.Text.RegularExpressions
 Public Class ReportTest
     Implements IDisposable
 
-    ''' <summary>Acme: no consolidate row. Zeta: consolidate date 01/Jun/2026, 300 credit before it.</summary>
     Public Sub New()
-        parties("Acme", "Zeta")
-        entry(1, "2026-05-10", "b1", 100, 0)
-        entry(1, "2026-05-20", "r1", 0, 40)
-        entry(2, "2026-05-10", "r2", 0, 500)
-        entry(2, "2026-05-20", "b2", 200, 0)
-        entry(2, "2026-06-05", "b3", 100, 0)
-        entry(2, "2026-06-10", "r3", 0, 50)
-        entry(2, "2026-07-01", "b4", 30, 0)
-        sql("insert into consolidate(accountid,cdate) values(?,?)", 2, "2026-06-01")
+        twoparties()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
