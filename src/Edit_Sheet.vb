@@ -50,6 +50,8 @@ Public Class Edit_Sheet
                 btnadd.Text = "Edit"
                 tblmain.Enabled = False
                 btnclose.Text = "Close"
+                dgridladger.Rows.Clear()
+                caltotal()
             End If
         ElseIf btnclose.Text = "Close" Then
             Me.Close()
@@ -69,7 +71,7 @@ Public Class Edit_Sheet
             End If
             While dgridladger.Rows.Count > 0
 
-                Dim str As String, customeridfrom As Long
+                Dim str As String, customeridfrom As Long = 0
                 str = "select customer_id from customer_master where customer_name='" & sqltext(dgridladger.Item(1, 0).Value) & "'"
                 cmd = New OleDbCommand(str, con)
                 dr = cmd.ExecuteReader
@@ -144,6 +146,8 @@ Public Class Edit_Sheet
         ElseIf dgridladger.CurrentCell.ColumnIndex = 4 Or dgridladger.CurrentCell.ColumnIndex = 5 Then
             Dim txtamount As TextBox = CType(e.Control, TextBox)
             txtamount.AutoCompleteSource = AutoCompleteSource.None
+            RemoveHandler txtamount.KeyPress, AddressOf txtrollno_keypress
+            RemoveHandler txtamount.KeyUp, AddressOf txtamount_KeyUp
             AddHandler txtamount.KeyPress, AddressOf txtrollno_keypress
             AddHandler txtamount.KeyUp, AddressOf txtamount_KeyUp
         End If

@@ -147,6 +147,8 @@ Public Class Ladger
                 btnadd.Text = "Add"
                 tblmain.Enabled = False
                 btnclose.Text = "Close"
+                dgridladger.Rows.Clear()
+                filltotal()
             End If
         ElseIf btnclose.Text = "Close" Then
             Me.Close()
@@ -154,7 +156,10 @@ Public Class Ladger
     End Sub
     Private Sub dgridladger_EditingControlShowing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgridladger.EditingControlShowing
         ' Only the Debit and Credit columns get numeric key filtering and live totals. Their
-        ' editing control is a TextBox because these are text box columns.
+        ' editing control is a TextBox because these are text box columns. Every column shares
+        ' that TextBox, so the handlers are first removed.
+        RemoveHandler e.Control.KeyPress, AddressOf txtrollno_keypress
+        RemoveHandler e.Control.KeyUp, AddressOf txtamount_KeyUp
         If dgridladger.CurrentCell.ColumnIndex = 3 Or dgridladger.CurrentCell.ColumnIndex = 4 Then
             Dim txtbox As TextBox
             txtbox = e.Control
@@ -205,14 +210,14 @@ Public Class Ladger
             Else
                 [cdate] = balancebillfrom
                 txtdate.Value = [cdate]
-                str = "select billdate,narration,damount,camount from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate>#" & [cdate] & "#"
+                str = "select billdate,narration,damount,camount from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate>#" & Format([cdate], "dd/MMM/yyyy") & "#"
             End If
             Dim index As Integer = 0
             dgridfilldetail.Rows.Clear()
             If balancebillfrom.ToString <> "" Then
                 ' The opening figure is credits minus debits up to the cut-off. For example,
                 ' credits 500 and debits 200 give 300, shown in the Credit column.
-                str = "select sum(camount)-sum(damount) from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate<=#" & [cdate] & "#"
+                str = "select sum(camount)-sum(damount) from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate<=#" & Format([cdate], "dd/MMM/yyyy") & "#"
                 cmd = New OleDb.OleDbCommand(str, con)
                 cmd.Parameters.AddWithValue("@name", cmbparty.Text)
                 openingvalue = cmd.ExecuteScalar
@@ -231,7 +236,7 @@ Public Class Ladger
                 End If
             End If
             If balancebillfrom.ToString <> "" Then
-                str = "select billdate,narration,damount,camount from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate>#" & [cdate] & "#"
+                str = "select billdate,narration,damount,camount from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate>#" & Format([cdate], "dd/MMM/yyyy") & "#"
                 cmd = New OleDb.OleDbCommand(str, con)
                 cmd.Parameters.AddWithValue("@name", cmbparty.Text)
                 dr = cmd.ExecuteReader

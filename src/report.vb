@@ -98,7 +98,7 @@ Public Class report
                 If Val(v1.ToString) < 0 Then
                     totaldebit = Val(v1.ToString)
                     Me.RichTextBox1.Text += "<td>" & Format(dfrom, "dd/MMM/yyyy") & "</td>" & vbNewLine
-                    Me.RichTextBox1.Text += "<td>Previous credit balance</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td>Previous debit balance</td>" & vbNewLine
                     Me.RichTextBox1.Text += "<td></td>" & vbNewLine
                     Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
                     Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
@@ -269,12 +269,13 @@ Public Class report
                     Me.RichTextBox1.Text += "<th>Debit</th>" & vbNewLine
                     Me.RichTextBox1.Text += "<th>Balance</th>" & vbNewLine
                     Me.RichTextBox1.Text += "</tr>" & vbNewLine
-                    ' dcredit is declared before the For loop. A party with no consolidate row
-                    ' keeps the previous party's date, or 01/01/0001 for the first party.
+                    ' dcredit is declared before the For loop and reset for each party, so a party
+                    ' with no consolidate row gets 01/01/0001: no opening row, and all its entries.
                     Dim v As String = "select cdate from consolidate where accountid=(select customer_id from customer_master where customer_name=?)"
                     cmd = New OleDbCommand(v, con)
                     cmd.Parameters.AddWithValue("@name", s(w))
                     dr = cmd.ExecuteReader
+                    dcredit = Nothing
                     If dr.Read Then
                         dcredit = CDate(dr(0))
                     End If
@@ -294,7 +295,7 @@ Public Class report
                         If Val(v1.ToString) < 0 Then
                             totaldebit = Val(v1.ToString)
                             Me.RichTextBox1.Text += "<td>" & Format(dcredit, "dd/MMM/yyyy") & "</td>" & vbNewLine
-                            Me.RichTextBox1.Text += "<td>Previous credit balance</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td>Previous debit balance</td>" & vbNewLine
                             Me.RichTextBox1.Text += "<td></td>" & vbNewLine
                             Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
                             Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine

@@ -53,13 +53,14 @@ Public Class EditSheetTest
                                                                                          frm.btnadd.PerformClick()
                                                                                      End Sub))
         find("Acme", frm.cmbparty)
-        frm.dgridladger.Item(1, 1).Value = "Zeta"
+        frm.dgridladger.Item(1, 0).Value = "Zeta"
+        frm.dgridladger.Item(1, 1).Value = "Nobody"
         frm.dgridladger.Item(2, 1).Value = "20/Dec/2026"
         frm.dgridladger.Item(3, 1).Value = "Bill #12 for O'Neil"
         frm.dgridladger.Item(4, 1).Value = "150"
         frm.dgridladger.Item(5, 1).Value = "5"
         frm.btnadd.PerformClick()
-        Assert.Equal(New String() {"1|1|Bill No. 1|100|0|15/Dec/2026", "2|3|Bill #12 for O'Neil|150|5|20/Dec/2026"},
+        Assert.Equal(New String() {"1|3|Bill No. 1|100|0|15/Dec/2026", "2|0|Bill #12 for O'Neil|150|5|20/Dec/2026"},
                      rows("select voucherid,accountid,narration,damount,camount,billdate from ladger where voucherid<3 order by voucherid", 6))
         Assert.Equal(0, frm.dgridladger.Rows.Count)
         Assert.Equal({"Edit", "Close"}, {frm.btnadd.Text, frm.btnclose.Text})
@@ -80,10 +81,12 @@ Public Class EditSheetTest
 
     <Fact>
     Public Sub CancelOfAnEditReturnsToEditAndClose()
+        find("Acme", frm.cmbparty)
         frm.btnadd.PerformClick()
         Assert.Equal({"Save", "Cancel"}, {frm.btnadd.Text, frm.btnclose.Text})
         Assert.Equal(New String() {"Are you sure you want to Cancel this sheet"}, answer(DialogResult.Yes, Sub() frm.btnclose.PerformClick()))
         Assert.Equal({"Edit", "Close"}, {frm.btnadd.Text, frm.btnclose.Text})
         Assert.False(frm.tblmain.Enabled)
+        Assert.Equal({0, 0}, {frm.dgridladger.Rows.Count, Val(frm.lbltotaldebit.Text)})
     End Sub
 End Class

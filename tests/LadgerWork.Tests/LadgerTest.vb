@@ -1,3 +1,6 @@
+Imports System.Globalization
+Imports System.Threading
+
 <Collection("app")>
 Public Class LadgerTest
     Implements IDisposable
@@ -72,6 +75,7 @@ Public Class LadgerTest
         Assert.Equal("Add", frm.btnadd.Text)
         Assert.Equal("Close", frm.btnclose.Text)
         Assert.False(frm.tblmain.Enabled)
+        Assert.Equal({0, 0}, {frm.dgridladger.Rows.Count, Val(frm.lbltotaldebit.Text)})
         Assert.Empty(rows("select voucherid from ladger", 1))
     End Sub
 
@@ -82,8 +86,15 @@ Public Class LadgerTest
         frm.cmbparty.SelectedItem = "Acme"
         Assert.Equal(New String() {"10/May/2026|b1|100.00|0.00|100", "20/May/2026|r1|0.00|40.00|60"}, gridrows(frm.dgridfilldetail))
         Assert.Equal({"100", "40", "-60"}, {frm.lbltotaldebitdetail.Text, frm.lbltotalcreditdetail.Text, frm.lbltotalclosing.Text})
-        ' With a consolidate row, the entries up to its date fold into one opening row.
-        frm.cmbparty.SelectedItem = "Zeta"
+        ' With a consolidate row, the entries up to its date fold into one opening row, also
+        ' where dates are written day first.
+        Dim culture As CultureInfo = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-GB")
+        Try
+            frm.cmbparty.SelectedItem = "Zeta"
+        Finally
+            Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Assert.Equal(New String() {"01/Jun/2026|Previous credit balance||300|-300", "05/Jun/2026|b3|100.00|0.00|-200",
                                    "10/Jun/2026|r3|0.00|50.00|-250", "01/Jul/2026|b4|30.00|0.00|-220"}, gridrows(frm.dgridfilldetail))
         Assert.Equal({"130", "350", "220"}, {frm.lbltotaldebitdetail.Text, frm.lbltotalcreditdetail.Text, frm.lbltotalclosing.Text})
