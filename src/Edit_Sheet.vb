@@ -146,13 +146,13 @@ Public Class Edit_Sheet
         ElseIf dgridladger.CurrentCell.ColumnIndex = 4 Or dgridladger.CurrentCell.ColumnIndex = 5 Then
             Dim txtamount As TextBox = CType(e.Control, TextBox)
             txtamount.AutoCompleteSource = AutoCompleteSource.None
-            RemoveHandler txtamount.KeyPress, AddressOf txtrollno_keypress
-            RemoveHandler txtamount.KeyUp, AddressOf txtamount_KeyUp
-            AddHandler txtamount.KeyPress, AddressOf txtrollno_keypress
-            AddHandler txtamount.KeyUp, AddressOf txtamount_KeyUp
+            RemoveHandler txtamount.KeyPress, AddressOf amountcell_KeyPress
+            RemoveHandler txtamount.KeyUp, AddressOf amountcell_KeyUp
+            AddHandler txtamount.KeyPress, AddressOf amountcell_KeyPress
+            AddHandler txtamount.KeyUp, AddressOf amountcell_KeyUp
         End If
     End Sub
-    Private Sub txtrollno_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub amountcell_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         If dgridladger.CurrentCell.ColumnIndex <> 4 And dgridladger.CurrentCell.ColumnIndex <> 5 Then
             Exit Sub
         End If
@@ -178,7 +178,7 @@ Public Class Edit_Sheet
         Next
     End Sub
 
-    Private Sub txtamount_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub amountcell_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If dgridladger.CurrentCell.ColumnIndex = 4 Then
             dgridladger.Item(4, dgridladger.CurrentRow.Index).Value = sender.text
             caltotal()
@@ -188,7 +188,7 @@ Public Class Edit_Sheet
         End If
     End Sub
 
-    Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtnarration.KeyDown
+    Private Sub txtnarration_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtnarration.KeyDown
         If e.KeyCode = Keys.Enter Then
             Dim str As String
             If cmbparty.Text = "" Then

@@ -158,18 +158,18 @@ Public Class Ladger
         ' Only the Debit and Credit columns get numeric key filtering and live totals. Their
         ' editing control is a TextBox because these are text box columns. Every column shares
         ' that TextBox, so the handlers are first removed.
-        RemoveHandler e.Control.KeyPress, AddressOf txtrollno_keypress
-        RemoveHandler e.Control.KeyUp, AddressOf txtamount_KeyUp
+        RemoveHandler e.Control.KeyPress, AddressOf amountcell_KeyPress
+        RemoveHandler e.Control.KeyUp, AddressOf amountcell_KeyUp
         If dgridladger.CurrentCell.ColumnIndex = 3 Or dgridladger.CurrentCell.ColumnIndex = 4 Then
             Dim txtbox As TextBox
             txtbox = e.Control
-            AddHandler txtbox.KeyPress, AddressOf txtrollno_keypress
-            AddHandler txtbox.KeyUp, AddressOf txtamount_KeyUp
+            AddHandler txtbox.KeyPress, AddressOf amountcell_KeyPress
+            AddHandler txtbox.KeyUp, AddressOf amountcell_KeyUp
         End If
 
     End Sub
 
-    Private Sub txtrollno_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub amountcell_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         If sender.text.contains(e.KeyChar) = True Then
             If Asc(e.KeyChar) = 46 Then e.KeyChar = ""
         End If
@@ -321,7 +321,7 @@ Public Class Ladger
         lbltotalclosing.Text = Val(lbltotalcreditdetail.Text) - Val(lbltotaldebitdetail.Text)
     End Sub
 
-    Private Sub txtamount_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub amountcell_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If dgridladger.CurrentCell.ColumnIndex = 3 Then
             ' The editing text is copied into the cell before it is committed, so the totals
             ' follow each keystroke.
