@@ -157,11 +157,11 @@ Public Class Edit_Sheet
             Exit Sub
         End If
         If sender.text.Contains(e.KeyChar) = True Then
-            If Asc(e.KeyChar) = Keys.Delete Then
+            If e.KeyChar = "."c Then
                 e.KeyChar = Nothing
             End If
         End If
-        If Not IsNumeric(e.KeyChar) And Asc(e.KeyChar) <> Keys.Back And Asc(e.KeyChar) <> Keys.Delete Then
+        If Not IsNumeric(e.KeyChar) And Asc(e.KeyChar) <> Keys.Back And e.KeyChar <> "."c Then
             e.KeyChar = Nothing
         End If
     End Sub

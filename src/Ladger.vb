@@ -82,11 +82,11 @@ Public Class Ladger
     Private Sub txtamount_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtamount.KeyPress
         ' Only one decimal point is allowed. A second '.' is dropped when the text already
         ' contains one.
-        If Asc(e.KeyChar) = 46 Then
+        If e.KeyChar = "."c Then
             If sender.text.contains(e.KeyChar) = True Then e.KeyChar = ""
         End If
-        ' Digits, backspace (8) and '.' (46) pass, and every other key is suppressed.
-        If Not IsNumeric(e.KeyChar) And Not Asc(e.KeyChar) = 8 And Not Asc(e.KeyChar) = 46 Then e.KeyChar = ""
+        ' Digits, backspace and '.' pass, and every other key is suppressed.
+        If Not IsNumeric(e.KeyChar) And Not Asc(e.KeyChar) = Keys.Back And Not e.KeyChar = "."c Then e.KeyChar = ""
 
     End Sub
 
@@ -171,15 +171,15 @@ Public Class Ladger
 
     Private Sub amountcell_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         If sender.text.contains(e.KeyChar) = True Then
-            If Asc(e.KeyChar) = 46 Then e.KeyChar = ""
+            If e.KeyChar = "."c Then e.KeyChar = ""
         End If
-        If Not IsNumeric(e.KeyChar) And Not Asc(e.KeyChar) = 8 And Not Asc(e.KeyChar) = 46 Then e.KeyChar = ""
+        If Not IsNumeric(e.KeyChar) And Not Asc(e.KeyChar) = Keys.Back And Not e.KeyChar = "."c Then e.KeyChar = ""
 
     End Sub
 
     Private Sub txtnarration_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtnarration.KeyPress
-        ' Apostrophes (39) are blocked from the narration.
-        If Asc(e.KeyChar) = 39 Then e.KeyChar = ""
+        ' Apostrophes are blocked from the narration.
+        If e.KeyChar = "'"c Then e.KeyChar = ""
     End Sub
 
     Private Sub cmbparty_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbparty.SelectedIndexChanged
