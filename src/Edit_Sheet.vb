@@ -44,9 +44,7 @@ Public Class Edit_Sheet
 
     Private Sub btnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclose.Click
         If btnclose.Text = "Cancel" Then
-            Dim result As New DialogResult
-            result = MessageBox.Show("Are you sure you want to Cancel this sheet", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
-            If result = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show("Are you sure you want to Cancel this sheet", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
                 btnadd.Text = "Edit"
                 tblmain.Enabled = False
                 btnclose.Text = "Close"
@@ -63,7 +61,6 @@ Public Class Edit_Sheet
             btnadd.Text = "Save"
             tblmain.Enabled = True
             btnclose.Text = "Cancel"
-            tblmain.Enabled = True
         ElseIf btnadd.Text = "Save" Then
             If dgridladger.Rows.Count = 0 Then
                 MsgBox("No Record for updation")
@@ -235,9 +232,7 @@ Public Class Edit_Sheet
         If dgridladger.Rows.Count = 0 Then
             MsgBox("No record for deletion")
         Else
-            Dim result As New DialogResult
-            result = MessageBox.Show("Are you sure you want to delete this record", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
-            If result = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show("Are you sure you want to delete this record", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
                 Dim str As String
                 str = "delete from ladger where voucherid=" & Val(dgridladger.Item(0, dgridladger.CurrentRow.Index).Value)
                 cmd = New OleDbCommand(str, con)

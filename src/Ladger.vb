@@ -186,7 +186,7 @@ Public Class Ladger
 
         Try
             Dim str As String
-            Dim openingbalance, debittotal As Double
+            Dim openingbalance, amount As Double
             Dim openingvalue As Object
             Dim [cdate] As Date
             Dim balancebillfrom As Object
@@ -197,8 +197,7 @@ Public Class Ladger
             cmd = New OleDb.OleDbCommand(str, con)
             cmd.Parameters.AddWithValue("@name", cmbparty.Text)
             dr = cmd.ExecuteReader
-            Dim flag As Boolean = dr.Read
-            If flag = True Then
+            If dr.Read Then
                 balancebillfrom = dr(0).ToString
             Else
                 balancebillfrom = ""
@@ -244,14 +243,12 @@ Public Class Ladger
                     dgridfilldetail.Rows.Add()
                     dgridfilldetail.Item(0, index).Value = Format(dr(0), "dd/MMM/yyyy")
                     dgridfilldetail.Item(1, index).Value = dr(1).ToString
-                    debittotal = Val(dr(2).ToString)
-                    totaldebit = totaldebit + debittotal
-                    dgridfilldetail.Item(2, index).Value = debittotal.ToString("#0.00")
-                    debittotal = 0
-                    debittotal = Val(dr(3).ToString)
-                    totalcredit = totalcredit + debittotal
-                    dgridfilldetail.Item(3, index).Value = debittotal.ToString("#0.00")
-                    debittotal = 0
+                    amount = Val(dr(2).ToString)
+                    totaldebit = totaldebit + amount
+                    dgridfilldetail.Item(2, index).Value = amount.ToString("#0.00")
+                    amount = Val(dr(3).ToString)
+                    totalcredit = totalcredit + amount
+                    dgridfilldetail.Item(3, index).Value = amount.ToString("#0.00")
                     ' The running balance is the previous balance plus debit minus credit. For
                     ' example, a debit of 100 followed by a credit of 40 gives 100, then 60.
                     If index = 0 Then
@@ -270,14 +267,12 @@ Public Class Ladger
                     dgridfilldetail.Rows.Add()
                     dgridfilldetail.Item(0, index).Value = Format(dr(0), "dd/MMM/yyyy")
                     dgridfilldetail.Item(1, index).Value = dr(1).ToString
-                    debittotal = Val(dr(2).ToString)
-                    totaldebit = totaldebit + debittotal
-                    dgridfilldetail.Item(2, index).Value = debittotal.ToString("#0.00")
-                    debittotal = 0
-                    debittotal = Val(dr(3).ToString)
-                    totalcredit = totalcredit + debittotal
-                    dgridfilldetail.Item(3, index).Value = debittotal.ToString("#0.00")
-                    debittotal = 0
+                    amount = Val(dr(2).ToString)
+                    totaldebit = totaldebit + amount
+                    dgridfilldetail.Item(2, index).Value = amount.ToString("#0.00")
+                    amount = Val(dr(3).ToString)
+                    totalcredit = totalcredit + amount
+                    dgridfilldetail.Item(3, index).Value = amount.ToString("#0.00")
                     If index = 0 Then
                         dgridfilldetail.Item(4, index).Value = Val(dgridfilldetail.Item(2, index).Value) - Val(dgridfilldetail.Item(3, index).Value)
                     Else
@@ -309,7 +304,6 @@ Public Class Ladger
             lbltotaldebit.Text = Val(lbltotaldebit.Text) + Val(dgridladger.Item(3, index).Value)
             lblcredittotal.Text = Val(lblcredittotal.Text) + Val(dgridladger.Item(4, index).Value)
         Next
-        index = 0
         rowcount = dgridfilldetail.Rows.Count
         For index = 0 To rowcount - 1
             lbltotaldebitdetail.Text = Val(lbltotaldebitdetail.Text) + Val(dgridfilldetail.Item(2, index).Value)
