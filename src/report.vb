@@ -3,12 +3,9 @@ Public Class report
     Dim cmd As OleDbCommand
     Dim con As OleDbConnection
     Dim dr As OleDbDataReader
-    Dim dr1 As OleDbDataReader
-    Dim a As Integer
     Dim pre As Double
-    Dim totaldebit, totalcredit As Double
-    Dim p As String
-    Dim rn As Long
+    Dim debit, credit As Double
+    Dim partyname As String
     ''' <summary>
     ''' Builds one party's ledger as HTML text and shows it in WebBrowser1. id selects the opening
     ''' balance, and qry is run as given. qry's columns are read by position: 0 date, 1 narration, 2
@@ -16,8 +13,8 @@ Public Class report
     ''' so qry must apply the range itself.
     ''' </summary>
     Public Sub fillreport(ByVal id As Integer, ByVal qry As String, ByVal dfrom As Date, ByVal dto As Date, ByVal party As String)
-        ' This local hides the field of the same name. It starts at 1 and only grows, so every
-        ' ledger row adds to pre rather than restarting the balance.
+        ' a starts at 1 and only grows, so every ledger row adds to pre rather than restarting the
+        ' balance.
         Dim a As Integer
         Try
             a = 1
@@ -27,7 +24,7 @@ Public Class report
             con = New OleDbConnection(str)
             con.Open()
             Me.Show()
-            p = party
+            partyname = party
 
             ' Text is appended, never cleared, so a second call on the same form adds a second
             ' document to the buffer.
@@ -85,32 +82,32 @@ Public Class report
             ' The opening balance is credits minus debits strictly before dfrom, so entries dated
             ' dfrom appear as rows instead. For example, 500 credit and 800 debit gives -300,
             ' shown under Debit.
-            Dim v As String = "select sum(camount)-sum(damount) from ladger where accountid=" & id & " and billdate<#" & Format(dfrom, "dd/MMM/yyyy") & "#"
-            cmd = New OleDbCommand(v, con)
-            Dim v1 As Object = cmd.ExecuteScalar
+            Dim sql As String = "select sum(camount)-sum(damount) from ladger where accountid=" & id & " and billdate<#" & Format(dfrom, "dd/MMM/yyyy") & "#"
+            cmd = New OleDbCommand(sql, con)
+            Dim openingvalue As Object = cmd.ExecuteScalar
             ' Access returns Null for SUM over no rows, so ExecuteScalar gives DBNull, whose
             ' ToString is "". In that case no opening row is written and pre keeps whatever value
             ' it held.
-            If v1.ToString = "" Then
-                totalcredit = 0
+            If openingvalue.ToString = "" Then
+                credit = 0
             Else
                 Me.RichTextBox1.Text += "<tr>" & vbNewLine
-                If Val(v1.ToString) < 0 Then
-                    totaldebit = Val(v1.ToString)
+                If Val(openingvalue.ToString) < 0 Then
+                    debit = Val(openingvalue.ToString)
                     Me.RichTextBox1.Text += "<td>" & Format(dfrom, "dd/MMM/yyyy") & "</td>" & vbNewLine
                     Me.RichTextBox1.Text += "<td>Previous debit balance</td>" & vbNewLine
                     Me.RichTextBox1.Text += "<td></td>" & vbNewLine
-                    Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
-                    Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
-                    pre = totaldebit
+                    Me.RichTextBox1.Text += "<td align=right>" & debit & "</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td align=right>" & debit & "</td>" & vbNewLine
+                    pre = debit
                 Else
-                    totalcredit = Val(v1.ToString)
+                    credit = Val(openingvalue.ToString)
                     Me.RichTextBox1.Text += "<td>" & Format(dfrom, "dd/MMM/yyyy") & "</td>" & vbNewLine
                     Me.RichTextBox1.Text += "<td>Previous credit balance</td>" & vbNewLine
-                    Me.RichTextBox1.Text += "<td align=right>" & totalcredit & "</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td align=right>" & credit & "</td>" & vbNewLine
                     Me.RichTextBox1.Text += "<td></td>" & vbNewLine
-                    Me.RichTextBox1.Text += "<td align=right>" & totalcredit & "</td>" & vbNewLine
-                    pre = totalcredit
+                    Me.RichTextBox1.Text += "<td align=right>" & credit & "</td>" & vbNewLine
+                    pre = credit
 
                 End If
                 Me.RichTextBox1.Text += "</tr>" & vbNewLine
@@ -123,25 +120,19 @@ Public Class report
                 Me.RichTextBox1.Text += "<tr>" & vbNewLine
                 Me.RichTextBox1.Text += "<td>" & Format(dr(0), "dd/MMM/yyyy") & "</td>" & vbNewLine
                 Me.RichTextBox1.Text += "<td>" & dr(1).ToString & "</td>" & vbNewLine
-                Dim v2 As Double
                 ' Val reads the leading number and returns 0 for an empty or Null amount.
-                v2 = Val(dr(3).ToString)
-                ' Despite their names, these hold only the current row's amounts, not totals.
-                totalcredit = v2
-                Me.RichTextBox1.Text += "<td align=right>" & v2.ToString("#0.00") & "</td>" & vbNewLine
-                v2 = 0
-                v2 = Val(dr(2).ToString)
-                totaldebit = v2
-                Me.RichTextBox1.Text += "<td align=right>" & v2.ToString("#0.00") & "</td>" & vbNewLine
-                v2 = 0
+                credit = Val(dr(3).ToString)
+                Me.RichTextBox1.Text += "<td align=right>" & credit.ToString("#0.00") & "</td>" & vbNewLine
+                debit = Val(dr(2).ToString)
+                Me.RichTextBox1.Text += "<td align=right>" & debit.ToString("#0.00") & "</td>" & vbNewLine
                 If a = 0 Then
-                    Me.RichTextBox1.Text += "<td align=right>" & (Val(totalcredit - totaldebit).ToString("#0.00")) & "</td>" & vbNewLine
-                    pre = Val(totalcredit - totaldebit)
+                    Me.RichTextBox1.Text += "<td align=right>" & (credit - debit).ToString("#0.00") & "</td>" & vbNewLine
+                    pre = credit - debit
                 Else
                     ' Running balance: with pre 200, credit 50 and debit 120, the row shows 130,
                     ' and 130 carries to the next row.
-                    Me.RichTextBox1.Text += "<td align=right>" & (Val(pre + totalcredit - totaldebit).ToString("#0.00")) & "</td>" & vbNewLine
-                    pre = pre + totalcredit - totaldebit
+                    Me.RichTextBox1.Text += "<td align=right>" & (pre + credit - debit).ToString("#0.00") & "</td>" & vbNewLine
+                    pre = pre + credit - debit
                 End If
                 Me.RichTextBox1.Text += "</tr>" & vbNewLine
             Loop
@@ -151,8 +142,8 @@ Public Class report
             Me.RichTextBox1.Text += "</body>" & vbNewLine
             Me.RichTextBox1.Text += "</html>"
             ' The file is named after the party. FormClosing deletes the same name.
-            Me.RichTextBox1.SaveFile(p & ".htm", RichTextBoxStreamType.PlainText)
-            WebBrowser1.Navigate(Application.StartupPath & "\" & p & ".htm")
+            Me.RichTextBox1.SaveFile(partyname & ".htm", RichTextBoxStreamType.PlainText)
+            WebBrowser1.Navigate(Application.StartupPath & "\" & partyname & ".htm")
             ' The RichTextBox only serves as a text buffer for the HTML and stays hidden once the
             ' page is loaded.
             Me.RichTextBox1.Visible = False
@@ -179,24 +170,24 @@ Public Class report
     ''' </summary>
     Private Sub report_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
-            IO.File.Delete(p & ".htm")
+            IO.File.Delete(partyname & ".htm")
             My.Computer.FileSystem.DeleteFile("closing.htm")
         Catch ex As Exception
         End Try
     End Sub
 
     ''' <summary>
-    ''' Builds a closing-balance page for parties s(0) to s(c-1), so s and bsel need at least c
-    ''' items. If bsel(w) is False, the party gets one row with its balance over all dates. If True,
-    ''' it gets a full ledger starting from its consolidate date.
+    ''' Builds a closing-balance page for parties names(0) to names(count-1), so names and bsel need
+    ''' at least count items. If bsel(w) is False, the party gets one row with its balance over all
+    ''' dates. If True, it gets a full ledger starting from its consolidate date.
     ''' </summary>
-    Public Sub reportclosing(ByVal s As String(), ByVal c As Integer, ByVal bsel() As Boolean)
+    Public Sub reportclosing(ByVal names As String(), ByVal count As Integer, ByVal bsel() As Boolean)
         Try
             Dim str As String = "Provider=Microsoft.ACE.OLEDB.12.0;data source=" & Application.StartupPath & "/ladger.accdb;"
             con = New OleDbConnection(str)
             con.Open()
             Me.Show()
-            Dim dcredit As DateTime
+            Dim consolidatedate As DateTime
             Me.RichTextBox1.Text += "<html>" & vbNewLine
             Me.RichTextBox1.Text += "<center><head>" & vbNewLine
             Me.RichTextBox1.Text += "<TITLE> REPORT </title>" & vbNewLine
@@ -208,7 +199,7 @@ Public Class report
             Me.RichTextBox1.Text += "<h3>Closing Balance</h3><br>" & vbNewLine
             Me.RichTextBox1.Text += "<b>" & vbNewLine
 
-            For w As Integer = 0 To c - 1
+            For w As Integer = 0 To count - 1
                 Dim totalcreditr, totaldebitr As Double
                 If bsel(w) = False Then
                     Me.RichTextBox1.Text += "<table border=1 id=""box-table-b"">" & vbNewLine
@@ -222,12 +213,12 @@ Public Class report
                     Me.RichTextBox1.Text += "</b>" & vbNewLine
                     Me.RichTextBox1.Text += "<tr>" & vbNewLine
 
-                    Me.RichTextBox1.Text += "<td>" & s(w) & "</td>" & vbNewLine
+                    Me.RichTextBox1.Text += "<td>" & names(w) & "</td>" & vbNewLine
                     ' OLE DB binds ? placeholders by position, not by name, so the order of
                     ' Parameters.Add calls must match the order of the ?s.
                     str = " select sum(camount)-sum(damount) as bal from ladger where accountid=(select customer_id from customer_master where customer_name=?)"
                     cmd = New OleDbCommand(str, con)
-                    cmd.Parameters.AddWithValue("@name", s(w))
+                    cmd.Parameters.AddWithValue("@name", names(w))
                     dr = cmd.ExecuteReader
                     ' An aggregate query always returns one row. A party with no entries reads ""
                     ' here, Val gives 0, and it falls to the credit branch with an empty cell.
@@ -257,7 +248,7 @@ Public Class report
                 Else
                     Me.RichTextBox1.Text += "<table  border=1 id=""box-table-b"">" & vbNewLine
                     Me.RichTextBox1.Text += "<tr>" & vbNewLine
-                    Me.RichTextBox1.Text += "<th>Party: " & s(w) & "</th>" & vbNewLine
+                    Me.RichTextBox1.Text += "<th>Party: " & names(w) & "</th>" & vbNewLine
                     Me.RichTextBox1.Text += "</tr>" & vbNewLine
                     Me.RichTextBox1.Text += "</table>" & vbNewLine
                     Me.RichTextBox1.Text += "<table border=1 id=""box-table-b"">" & vbNewLine
@@ -269,60 +260,61 @@ Public Class report
                     Me.RichTextBox1.Text += "<th>Debit</th>" & vbNewLine
                     Me.RichTextBox1.Text += "<th>Balance</th>" & vbNewLine
                     Me.RichTextBox1.Text += "</tr>" & vbNewLine
-                    ' dcredit is declared before the For loop and reset for each party, so a party
-                    ' with no consolidate row gets 01/01/0001: no opening row, and all its entries.
-                    Dim v As String = "select cdate from consolidate where accountid=(select customer_id from customer_master where customer_name=?)"
-                    cmd = New OleDbCommand(v, con)
-                    cmd.Parameters.AddWithValue("@name", s(w))
+                    ' consolidatedate is declared before the For loop and reset for each party, so a
+                    ' party with no consolidate row gets 01/01/0001: no opening row, and all its
+                    ' entries.
+                    Dim sql As String = "select cdate from consolidate where accountid=(select customer_id from customer_master where customer_name=?)"
+                    cmd = New OleDbCommand(sql, con)
+                    cmd.Parameters.AddWithValue("@name", names(w))
                     dr = cmd.ExecuteReader
-                    dcredit = Nothing
+                    consolidatedate = Nothing
                     If dr.Read Then
-                        dcredit = CDate(dr(0))
+                        consolidatedate = CDate(dr(0))
                     End If
-                    Dim v1 As Object
+                    Dim openingvalue As Object
                     ' A DateTime never formats to an empty string, so this opening-balance query
                     ' always runs.
-                    If dcredit.ToString <> "" Then
-                        v = "select sum(camount)-sum(damount) from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate<#" & Format(dcredit, "dd/MMM/yyyy") & "#"
-                        cmd = New OleDbCommand(v, con)
-                        cmd.Parameters.AddWithValue("@name", s(w))
-                        v1 = cmd.ExecuteScalar
+                    If consolidatedate.ToString <> "" Then
+                        sql = "select sum(camount)-sum(damount) from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate<#" & Format(consolidatedate, "dd/MMM/yyyy") & "#"
+                        cmd = New OleDbCommand(sql, con)
+                        cmd.Parameters.AddWithValue("@name", names(w))
+                        openingvalue = cmd.ExecuteScalar
                     End If
-                    If v1.ToString = "" Then
-                        totalcredit = 0
+                    If openingvalue.ToString = "" Then
+                        credit = 0
                     Else
                         Me.RichTextBox1.Text += "<tr>" & vbNewLine
-                        If Val(v1.ToString) < 0 Then
-                            totaldebit = Val(v1.ToString)
-                            Me.RichTextBox1.Text += "<td>" & Format(dcredit, "dd/MMM/yyyy") & "</td>" & vbNewLine
+                        If Val(openingvalue.ToString) < 0 Then
+                            debit = Val(openingvalue.ToString)
+                            Me.RichTextBox1.Text += "<td>" & Format(consolidatedate, "dd/MMM/yyyy") & "</td>" & vbNewLine
                             Me.RichTextBox1.Text += "<td>Previous debit balance</td>" & vbNewLine
                             Me.RichTextBox1.Text += "<td></td>" & vbNewLine
-                            Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
-                            Me.RichTextBox1.Text += "<td align=right>" & totaldebit & "</td>" & vbNewLine
-                            pre = totaldebit
+                            Me.RichTextBox1.Text += "<td align=right>" & debit & "</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td align=right>" & debit & "</td>" & vbNewLine
+                            pre = debit
                         Else
-                            totalcredit = Val(v1.ToString)
-                            Me.RichTextBox1.Text += "<td>" & Format(dcredit, "dd/MMM/yyyy") & "</td>" & vbNewLine
+                            credit = Val(openingvalue.ToString)
+                            Me.RichTextBox1.Text += "<td>" & Format(consolidatedate, "dd/MMM/yyyy") & "</td>" & vbNewLine
                             Me.RichTextBox1.Text += "<td>Previous credit balance</td>" & vbNewLine
-                            Me.RichTextBox1.Text += "<td align=right>" & totalcredit & "</td>" & vbNewLine
+                            Me.RichTextBox1.Text += "<td align=right>" & credit & "</td>" & vbNewLine
                             Me.RichTextBox1.Text += "<td></td>" & vbNewLine
-                            Me.RichTextBox1.Text += "<td align=right>" & totalcredit & "</td>" & vbNewLine
-                            pre = totalcredit
+                            Me.RichTextBox1.Text += "<td align=right>" & credit & "</td>" & vbNewLine
+                            pre = credit
 
                         End If
                         Me.RichTextBox1.Text += "</tr>" & vbNewLine
                     End If
 
-                    ' With an opening row, entries are listed from dcredit on (>=), so the entries
-                    ' before that date are counted once, in the opening figure. Otherwise all
-                    ' entries are listed.
-                    If v1.ToString <> "" Then
-                        str = "select billdate,narration,damount,camount from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate>=#" & Format(dcredit, "dd/MMM/yyyy") & "#"
+                    ' With an opening row, entries are listed from consolidatedate on (>=), so the
+                    ' entries before that date are counted once, in the opening figure. Otherwise
+                    ' all entries are listed.
+                    If openingvalue.ToString <> "" Then
+                        str = "select billdate,narration,damount,camount from ladger where accountid=(select customer_id from customer_master where customer_name=?) and billdate>=#" & Format(consolidatedate, "dd/MMM/yyyy") & "#"
                     Else
                         str = "select billdate,narration,damount,camount from ladger where accountid=(select customer_id from customer_master where customer_name=?)"
                     End If
                     cmd = New OleDbCommand(str, con)
-                    cmd.Parameters.AddWithValue("@name", s(w))
+                    cmd.Parameters.AddWithValue("@name", names(w))
                     dr = cmd.ExecuteReader
                     ' r starts at 1 for each party, as a does in fillreport, so every row adds to
                     ' pre, which holds the party's opening balance, or 0 without an opening row.
@@ -331,22 +323,17 @@ Public Class report
                         Me.RichTextBox1.Text += "<tr>" & vbNewLine
                         Me.RichTextBox1.Text += "<td>" & Format(dr(0), "dd/MMM/yyyy") & "</td>" & vbNewLine
                         Me.RichTextBox1.Text += "<td>" & dr(1).ToString & "</td>" & vbNewLine
-                        Dim v11 As Double
-                        v11 = Val(dr(3).ToString)
-                        totalcredit = v11
-                        Me.RichTextBox1.Text += "<td align=right>" & v11.ToString("#0.00") & "</td>" & vbNewLine
-                        v11 = 0
-                        v11 = Val(dr(2).ToString)
-                        totaldebit = v11
-                        Me.RichTextBox1.Text += "<td align=right>" & v11.ToString("#0.00") & "</td>" & vbNewLine
-                        v11 = 0
+                        credit = Val(dr(3).ToString)
+                        Me.RichTextBox1.Text += "<td align=right>" & credit.ToString("#0.00") & "</td>" & vbNewLine
+                        debit = Val(dr(2).ToString)
+                        Me.RichTextBox1.Text += "<td align=right>" & debit.ToString("#0.00") & "</td>" & vbNewLine
                         If r = 0 Then
-                            Me.RichTextBox1.Text += "<td align=right>" & (Val(totalcredit - totaldebit).ToString("#0.00")) & "</td>" & vbNewLine
-                            pre = Val(totalcredit - totaldebit)
+                            Me.RichTextBox1.Text += "<td align=right>" & (credit - debit).ToString("#0.00") & "</td>" & vbNewLine
+                            pre = credit - debit
                         Else
 
-                            Me.RichTextBox1.Text += "<td align=right>" & (Val(pre + totalcredit - totaldebit).ToString("#0.00")) & "</td>" & vbNewLine
-                            pre = pre + totalcredit - totaldebit
+                            Me.RichTextBox1.Text += "<td align=right>" & (pre + credit - debit).ToString("#0.00") & "</td>" & vbNewLine
+                            pre = pre + credit - debit
                         End If
                         r = r + 1
                         Me.RichTextBox1.Text += "</tr>" & vbNewLine
@@ -358,8 +345,8 @@ Public Class report
                 End If
                 ' Reset so that one party's balance does not seed the next party's opening figure.
                 pre = 0
-                totalcredit = 0
-                totaldebit = 0
+                credit = 0
+                debit = 0
             Next
             Me.RichTextBox1.Text += "</body>" & vbNewLine
             Me.RichTextBox1.Text += "</html>"
